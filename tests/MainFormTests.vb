@@ -39,4 +39,29 @@ Public Class MainFormTests
         Assert.All(form.lvFolders.Items.Cast(Of ListViewItem)(), Sub(item) Assert.Equal(0, item.ImageIndex))
     End Sub
 
+    <Fact>
+    Public Sub TypingFiltersByAnyPartOfTheNameAndSpacesListAll()
+        form.txtSearch.Text = "lp"
+        Assert.Equal({"alpha", "alpine"}, Listed())
+        form.txtSearch.Text = "   "
+        Assert.Equal({"alpha", "alpine", "beta"}, Listed())
+    End Sub
+
+    <Fact>
+    Public Sub EnterWithAnEmptyListOpensNothing()
+        form.txtSearch.Text = "zzz"
+        Dim onKeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        onKeyPress.Invoke(form.txtSearch, {New KeyPressEventArgs(ControlChars.Cr)})
+        Assert.Empty(Listed())
+        Assert.Equal("zzz", form.txtSearch.Text)
+        Assert.True(form.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub SearchAfterTheParentFolderIsGoneKeepsTheList()
+        IO.Directory.Delete(parent, True)
+        form.txtSearch.Text = "lp"
+        Assert.Equal({"alpha", "alpine", "beta"}, Listed())
+    End Sub
+
 End Class
