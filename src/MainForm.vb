@@ -76,7 +76,12 @@ Public Class MainForm
         Me.Text = "Folder Finder - " & My.Settings.BasePath
 
         'Get a list of the folders in the current parent
-        aryFolders = IO.Directory.GetDirectories(My.Settings.BasePath, SearchPattern)
+        Try
+            aryFolders = IO.Directory.GetDirectories(My.Settings.BasePath, SearchPattern)
+        Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is IO.DirectoryNotFoundException
+            ' Search text holding a path separator or a character not allowed in paths matches no folder.
+            aryFolders = Nothing
+        End Try
 
         'Clear the listview
         Me.lvFolders.Items.Clear()

@@ -45,6 +45,8 @@ Public Class MainFormTests
         Assert.Equal({"alpha", "alpine"}, Listed())
         form.txtSearch.Text = "   "
         Assert.Equal({"alpha", "alpine", "beta"}, Listed())
+        form.txtSearch.Text = "lp/x"
+        Assert.Empty(Listed())
     End Sub
 
     <Fact>
